@@ -1,7 +1,8 @@
 Partial Public Class frm_ana
     Inherits System.Windows.Forms.Form
 
-    Dim Sorter As ListViewSorter
+    Dim Sorter As New ListViewSorter
+    Dim motorlar As New List(Of motor)
 
     Private surukle As Boolean
     Private p1 As Point
@@ -110,7 +111,7 @@ Partial Public Class frm_ana
         ayargoster()
     End Sub
 
-    Private Sub frm_ana_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frm_ana_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.tc_mani.SelectTab(Me.tp_hakkinda)
         ' When the settings can't be read the lists are not filled, so a later save would write
         ' empty lists.
@@ -438,7 +439,7 @@ Partial Public Class frm_ana
 
     End Sub
 
-    Private Sub frm_ana_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frm_ana_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Closing this window ends the whole application, not only this form.
         Application.Exit()
     End Sub

@@ -280,15 +280,15 @@ Partial Public Class frm_ana
         w.WriteLine("#ayar#")
         ' A VB True converts to -1, so Math.Abs writes 1 for True and 0 for False. That matches
         ' the "1" test in ayaryukle.
-        w.WriteLine("takvim=" & Math.Abs(Ayar.takvim))
-        w.WriteLine("ip=" & Math.Abs(Ayar.ip))
-        w.WriteLine("host=" & Math.Abs(Ayar.host))
-        w.WriteLine("url=" & Math.Abs(Ayar.url))
-        w.WriteLine("motor=" & Math.Abs(Ayar.motor))
-        w.WriteLine("prg=" & Math.Abs(Ayar.prg))
-        w.WriteLine("proxy=" & Math.Abs(cb_proxy.Checked))
-        w.WriteLine("onbellek=" & Math.Abs(cb_onbellek.Checked))
-        w.WriteLine("gecmis=" & Math.Abs(cb_gecmis.Checked))
+        w.WriteLine("takvim=" & Math.Abs(CInt(Ayar.takvim)))
+        w.WriteLine("ip=" & Math.Abs(CInt(Ayar.ip)))
+        w.WriteLine("host=" & Math.Abs(CInt(Ayar.host)))
+        w.WriteLine("url=" & Math.Abs(CInt(Ayar.url)))
+        w.WriteLine("motor=" & Math.Abs(CInt(Ayar.motor)))
+        w.WriteLine("prg=" & Math.Abs(CInt(Ayar.prg)))
+        w.WriteLine("proxy=" & Math.Abs(CInt(cb_proxy.Checked)))
+        w.WriteLine("onbellek=" & Math.Abs(CInt(cb_onbellek.Checked)))
+        w.WriteLine("gecmis=" & Math.Abs(CInt(cb_gecmis.Checked)))
         w.WriteLine("gyol=" & tb_gyol.Text)
         w.WriteLine("###")
     End Sub
@@ -332,7 +332,7 @@ Partial Public Class frm_ana
             m = lv_motor.Items(i).SubItems(1).Text
             ' Rebuilds the header from the current check box. Substring(2) drops the old ">" and
             ' flag, so ">1Name" unchecked is written as ">0Name".
-            w.WriteLine(">" & Math.Abs(lv_motor.Items(i).Checked) & motorlar(m).satir(0).Substring(2))
+            w.WriteLine(">" & Math.Abs(CInt(lv_motor.Items(i).Checked)) & motorlar(m).satir(0).Substring(2))
             For n = 1 To motorlar(m).satir.Count - 1
                 w.WriteLine(motorlar(m).satir(n))
             Next
