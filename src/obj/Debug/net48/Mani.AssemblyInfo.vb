@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("Mani"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+b1aa110a6c73ae324aa252f985bd799bb377b59c"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+e650e4c578f62a3414d6b51596d10a8f8758da2c"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("Mani"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("Mani"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0"),  _
