@@ -5,10 +5,43 @@ Public Class GirisTestleri
     Public Sub YanlisSifreReddedilirDogruSifreAnaPencereyiAcar()
         Dim mesajlar As List(Of String) = Yanitla(Sub() Assert.Null(GirisYap("9999")))
         Assert.Equal({"Şifre Yanlış!"}, mesajlar)
+        Assert.True(Application.OpenForms.OfType(Of Frm_giris)().Last().Visible)
         Dim ana As frm_ana = GirisYap()
         Assert.NotNull(ana)
         Assert.True(ana.Visible)
         Assert.Equal(Sifre, Frm_giris.sifre)
         Assert.False(Application.OpenForms.OfType(Of Frm_giris)().Last().Visible)
+    End Sub
+
+    <Fact>
+    Public Sub KaydedilenAyarlarSonrakiAcilistaGeriOkunur()
+        Dim ana As frm_ana = GirisYap()
+        ana.tc_mani.SelectedTab = ana.tp_host
+        ana.tb_host.Text = "ornek.com"
+        ana.btn_hostekle.PerformClick()
+        Assert.Equal("Ayarlar başarıyla kaydedildi", Yanitla(Sub() ana.Button5.PerformClick()).Last())
+        ana.Dispose()
+        File.Delete("ayarlar.txt")
+        ana = GirisYap()
+        Assert.Equal({"ornek.com"}, ana.lv_khost.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+    End Sub
+
+    <Fact>
+    Public Sub SifreDegistirilirYanlisMevcutSifreVeFarkliTekrarReddedilir()
+        Dim ana As frm_ana = GirisYap()
+        ana.tc_mani.SelectedTab = ana.tp_diger
+        Dim mesajlar As List(Of String) = Yanitla(
+            Sub()
+                ana.tb_msifre.Text = "4321" : ana.tb_ysifre.Text = "yeni12" : ana.tb_ysifre2.Text = "yeni12"
+                ana.btn_sdegistir.PerformClick()
+                ana.tb_msifre.Text = Sifre : ana.tb_ysifre2.Text = "yeni13"
+                ana.btn_sdegistir.PerformClick()
+                ana.tb_ysifre2.Text = "yeni12"
+                ana.btn_sdegistir.PerformClick()
+            End Sub)
+        Assert.Equal({"Şifre Yanlış!", "Şifreler farklı!", "Şifre Değiştirildi"}, mesajlar)
+        ana.Dispose()
+        Assert.Equal({"Şifre Yanlış!"}, Yanitla(Sub() Assert.Null(GirisYap(Sifre))))
+        Assert.NotNull(GirisYap("yeni12"))
     End Sub
 End Class

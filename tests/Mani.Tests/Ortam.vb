@@ -61,7 +61,8 @@ Public MustInherit Class Ortam
                                        mesajlar.Add(CStr(metin.GetValue(f)))
                                        f.DialogResult = cevap
                                    ElseIf diyalog IsNot Nothing Then
-                                       diyalog(f)
+                                       ' Later, so that a box that the window opens finds the timer free.
+                                       f.BeginInvoke(diyalog, f)
                                    End If
                                End Sub
         zaman.Start()
