@@ -13,10 +13,6 @@ Public Class AnaPencereTestleri
         Yaz("ayarlar.txt", satirlar.ToArray())
     End Sub
 
-    Private Shared Function Metinler(ByVal lv As ListView) As String()
-        Return lv.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
-    End Function
-
     <Fact>
     Public Sub AcilistaAyarDosyasiListelereVeDurumSatirlarinaOkunur()
         AyarDosyasi("#kurl#", "ornek.com/sayfa", "###")
@@ -149,5 +145,15 @@ Public Class AnaPencereTestleri
         Next
         Assert.True(ana.lv_motor.Items(0).Checked)
         Assert.Equal({"kumar"}, Metinler(ana.lv_kelime))
+    End Sub
+
+    <Fact>
+    Public Sub TusSuzgeciYalnizIzinliKarakterleriGecirir()
+        Dim ana As frm_ana = GirisYap()
+        Assert.False(ana.izinver("7"c, "0123456789*?"))
+        Assert.True(ana.izinver("a"c, "0123456789*?"))
+        Assert.False(ana.izinver(ChrW(Keys.Back), "0123456789*?"))
+        Assert.True(ana.izinver("A"c, "abc"))
+        Assert.False(ana.izinver("A"c, "abc", False))
     End Sub
 End Class

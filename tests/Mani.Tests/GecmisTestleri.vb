@@ -29,7 +29,7 @@ Public Class GecmisTestleri
         Dim ana As frm_ana = GirisYap()
         ana.tb_gyol.Text = Path.Combine(Klasor, "gecmis")
         ana.tc_mani.SelectedTab = ana.tp_gecmis
-        Assert.Equal({"14.12.2026"}, ana.lv_gecmis.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Assert.Equal({"14.12.2026"}, Metinler(ana.lv_gecmis))
         ana.lv_gecmis.Items(0).Selected = True
         Bekle(ana)
         Assert.Equal({"10.0.0.2"}, Satirlar(ana, 3))

@@ -23,7 +23,7 @@ Public Class GirisTestleri
         ana.Dispose()
         File.Delete("ayarlar.txt")
         ana = GirisYap()
-        Assert.Equal({"ornek.com"}, ana.lv_khost.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Assert.Equal({"ornek.com"}, Metinler(ana.lv_khost))
     End Sub
 
     <Fact>

@@ -18,7 +18,7 @@ Public Class ListeAlTestleri
         Dim ana As frm_ana = GirisYap()
         ana.lv_khost.Items.Add("ornek.com")
         Assert.Empty(Al(ana, "liste.txt"))
-        Assert.Equal({"ornek.com", "yeni.org"}, ana.lv_khost.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Assert.Equal({"ornek.com", "yeni.org"}, Metinler(ana.lv_khost))
         Assert.Equal(0, ana.lv_bhost.Items.Count)
     End Sub
 

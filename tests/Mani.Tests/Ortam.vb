@@ -33,6 +33,10 @@ Public MustInherit Class Ortam
         File.WriteAllLines(dosya, satirlar, New UTF8Encoding(False))
     End Sub
 
+    Protected Shared Function Metinler(ByVal lv As ListView) As String()
+        Return lv.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+    End Function
+
     ''' <summary>
     ''' Signs in through Frm_giris as the program does and answers the window that it opens.
     ''' </summary>
