@@ -24,7 +24,7 @@ Public MustInherit Class Ortam
         frm_ana.Ayar.url = True
         frm_ana.Ayar.motor = True
         frm_ana.Ayar.prg = True
-        If Threading.SynchronizationContext.Current IsNot GetType(WindowsFormsSynchronizationContext) Then
+        If Not TypeOf Threading.SynchronizationContext.Current Is WindowsFormsSynchronizationContext Then
             Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         End If
     End Sub
