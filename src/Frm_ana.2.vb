@@ -430,6 +430,7 @@ Partial Public Class frm_ana
         ' as a number.
         Select Case r
             Case 0
+                Frm_giris.sifre = Me.tb_ysifre.Text
                 Bilgi("Şifre Değiştirildi")
             Case 3
                 Hata("Şifre Yanlış!")

@@ -40,6 +40,8 @@ Public Class GirisTestleri
                 ana.btn_sdegistir.PerformClick()
             End Sub)
         Assert.Equal({"Şifre Yanlış!", "Şifreler farklı!", "Şifre Değiştirildi"}, mesajlar)
+        Assert.Equal("Ayarlar başarıyla kaydedildi", Yanitla(Sub() ana.Button5.PerformClick()).Last())
+        Assert.Equal(File.ReadAllText("ayarlar.txt"), File.ReadAllText("mani.uygulanan"))
         ana.Dispose()
         Assert.Equal({"Şifre Yanlış!"}, Yanitla(Sub() Assert.Null(GirisYap(Sifre))))
         Assert.NotNull(GirisYap("yeni12"))
