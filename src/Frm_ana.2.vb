@@ -6,6 +6,7 @@ Partial Public Class frm_ana
 
     Private surukle As Boolean
     Private p1 As Point
+    Private gecmisbekliyor As Boolean
 
 
     ''' <summary>
@@ -460,6 +461,10 @@ Partial Public Class frm_ana
         ' Progress reports during the scan carry no rows; only the last one carries the list,
         ' added in one call.
         If Not liste Is Nothing Then Me.lv_gdetay.Items.AddRange(liste.ToArray)
+    End Sub
+
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If gecmisbekliyor Then gecmisbekliyor = False : gecmisdetay(0)
     End Sub
 
     ''' <summary>

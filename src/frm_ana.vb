@@ -461,6 +461,8 @@ Partial Public Class frm_ana
         End If
     End Sub
     Public Sub gecmisdetay(ByVal tip As Byte)
+        ' A request made while the worker is busy runs again when the worker completes.
+        If BackgroundWorker1.IsBusy Then gecmisbekliyor = True : Exit Sub
         lv_gdetay.Items.Clear()
         If lv_gecmis.SelectedItems.Count > 0 Then
             If File.Exists(lv_gecmis.SelectedItems(0).SubItems(1).Text) Then
@@ -469,8 +471,7 @@ Partial Public Class frm_ana
                 Dim p As New gpar
                 p.dosya = lv_gecmis.SelectedItems(0).SubItems(1).Text
                 p.tip = _tip
-                ' The file is read on the background worker. RunWorkerAsync throws if the worker
-                ' is still busy.
+                ' The file is read on the background worker.
                 BackgroundWorker1.RunWorkerAsync(p)
             End If
         End If
