@@ -94,11 +94,11 @@ Partial Class frm_ana
         Me.tp_kurl = New System.Windows.Forms.TabPage()
         Me.lv_kurl = New System.Windows.Forms.ListView()
         Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader()
-        Me.btn_kurlekle = New System.Windows.Forms.Button()
+        Me.btn_kurlsil = New System.Windows.Forms.Button()
         Me.tp_burl = New System.Windows.Forms.TabPage()
         Me.lv_burl = New System.Windows.Forms.ListView()
         Me.ColumnHeader9 = New System.Windows.Forms.ColumnHeader()
-        Me.btn_burlekle = New System.Windows.Forms.Button()
+        Me.btn_burlsil = New System.Windows.Forms.Button()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.tb_url = New System.Windows.Forms.TextBox()
         Me.btn_urlekle = New System.Windows.Forms.Button()
@@ -577,7 +577,7 @@ Partial Class frm_ana
         Me.tc_url.Name = "tc_url"
         Me.tc_url.Size = New System.Drawing.Size(410, 410)
         Me.tp_kurl.Controls.Add(Me.lv_kurl)
-        Me.tp_kurl.Controls.Add(Me.btn_kurlekle)
+        Me.tp_kurl.Controls.Add(Me.btn_kurlsil)
         Me.tp_kurl.UseVisualStyleBackColor = True
         Me.tp_kurl.Name = "tp_kurl"
         Me.tp_kurl.Text = "Engellenenler"
@@ -590,12 +590,12 @@ Partial Class frm_ana
         Me.lv_kurl.Size = New System.Drawing.Size(390, 340)
         Me.ColumnHeader8.Width = 365
         Me.ColumnHeader8.Text = "Engellenenler"
-        Me.btn_kurlekle.Location = New System.Drawing.Point(5, 350)
-        Me.btn_kurlekle.Name = "btn_kurlekle"
-        Me.btn_kurlekle.Size = New System.Drawing.Size(75, 23)
-        Me.btn_kurlekle.Text = "Sil"
+        Me.btn_kurlsil.Location = New System.Drawing.Point(5, 350)
+        Me.btn_kurlsil.Name = "btn_kurlsil"
+        Me.btn_kurlsil.Size = New System.Drawing.Size(75, 23)
+        Me.btn_kurlsil.Text = "Sil"
         Me.tp_burl.Controls.Add(Me.lv_burl)
-        Me.tp_burl.Controls.Add(Me.btn_burlekle)
+        Me.tp_burl.Controls.Add(Me.btn_burlsil)
         Me.tp_burl.UseVisualStyleBackColor = True
         Me.tp_burl.Name = "tp_burl"
         Me.tp_burl.Text = "İzin Verilenler"
@@ -608,10 +608,10 @@ Partial Class frm_ana
         Me.lv_burl.Size = New System.Drawing.Size(390, 340)
         Me.ColumnHeader9.Width = 365
         Me.ColumnHeader9.Text = "İzin Verilenler"
-        Me.btn_burlekle.Location = New System.Drawing.Point(5, 350)
-        Me.btn_burlekle.Name = "btn_burlekle"
-        Me.btn_burlekle.Size = New System.Drawing.Size(75, 23)
-        Me.btn_burlekle.Text = "Sil"
+        Me.btn_burlsil.Location = New System.Drawing.Point(5, 350)
+        Me.btn_burlsil.Name = "btn_burlsil"
+        Me.btn_burlsil.Size = New System.Drawing.Size(75, 23)
+        Me.btn_burlsil.Text = "Sil"
         Me.Label15.AutoSize = True
         Me.Label15.Location = New System.Drawing.Point(440, 20)
         Me.Label15.Name = "Label15"

@@ -36,13 +36,13 @@ Partial Class frm_ana
     Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents btn_kurlekle As System.Windows.Forms.Button
+    Friend WithEvents btn_kurlsil As System.Windows.Forms.Button
     Friend WithEvents tp_burl As System.Windows.Forms.TabPage
     Friend WithEvents lv_burl As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents btn_burlekle As System.Windows.Forms.Button
+    Friend WithEvents btn_burlsil As System.Windows.Forms.Button
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents tb_url As System.Windows.Forms.TextBox
     Friend WithEvents btn_urlekle As System.Windows.Forms.Button

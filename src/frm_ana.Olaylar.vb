@@ -205,24 +205,24 @@ Partial Public Class frm_ana
         sil(Me.lv_kelime)
     End Sub
 
-    Private Sub tb_ip1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tb_kip1.KeyPress
+    Private Sub tb_kip1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tb_kip1.KeyPress
         ' The IP parts accept digits and the wildcards "*" and "?".
         e.Handled = izinver(e.KeyChar, "0123456789*?")
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tb_kip2.KeyPress
+    Private Sub tb_kip2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tb_kip2.KeyPress
         e.Handled = izinver(e.KeyChar, "0123456789*?")
     End Sub
 
-    Private Sub TextBox4_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tb_kip3.KeyPress
+    Private Sub tb_kip3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tb_kip3.KeyPress
         e.Handled = izinver(e.KeyChar, "0123456789*?")
     End Sub
 
-    Private Sub TextBox2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tb_kip4.KeyPress
+    Private Sub tb_kip4_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tb_kip4.KeyPress
         e.Handled = izinver(e.KeyChar, "0123456789*?")
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_kipekle.Click
+    Private Sub btn_kipekle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_kipekle.Click
         ' All four parts must be filled; each part is checked for content only, not for range.
         If Me.tb_kip1.Text.Length = 0 Or Me.tb_kip2.Text.Length = 0 Or Me.tb_kip3.Text.Length = 0 Or Me.tb_kip4.Text.Length = 0 Then
             Hata("IP alanı boş olamaz!")
@@ -301,15 +301,15 @@ Partial Public Class frm_ana
         lv.Items.Add(Me.tb_url.Text)
     End Sub
 
-    Private Sub btn_kurlekle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_kurlekle.Click
+    Private Sub btn_kurlsil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_kurlsil.Click
         sil(Me.lv_kurl)
     End Sub
 
-    Private Sub btn_burlekle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_burlekle.Click
+    Private Sub btn_burlsil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_burlsil.Click
         sil(Me.lv_burl)
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_proxy.CheckedChanged
+    Private Sub cb_proxy_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_proxy.CheckedChanged
         Dim cb As CheckBox
         cb = CType(sender, CheckBox)
         ' Image 1 shows the checked state, image 0 the unchecked one.
@@ -327,12 +327,12 @@ Partial Public Class frm_ana
 
     End Sub
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If Frm_al.goster(3) <> DialogResult.None Then
         End If
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If Frm_al.goster(4) <> DialogResult.None Then
         End If
     End Sub
@@ -363,7 +363,7 @@ Partial Public Class frm_ana
         Me.tc_mani.SelectTab(Me.tp_motor)
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_onbellek.CheckedChanged
+    Private Sub cb_onbellek_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_onbellek.CheckedChanged
         Dim cb As CheckBox
         cb = CType(sender, CheckBox)
         If cb.Checked Then cb.ImageIndex = 1 Else cb.ImageIndex = 0
@@ -581,17 +581,17 @@ Partial Public Class frm_ana
 
     End Sub
 
-    Private Sub Panel1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_surukle.MouseMove
+    Private Sub pnl_surukle_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_surukle.MouseMove
         ' e.Location is relative to the panel, so moving the form by its change from the press
         ' point keeps the grabbed point under the cursor.
         If surukle Then Me.Location += (e.Location - p1)
     End Sub
 
-    Private Sub Panel1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_surukle.MouseUp
+    Private Sub pnl_surukle_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_surukle.MouseUp
         surukle = False
     End Sub
 
-    Private Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_surukle.MouseDown
+    Private Sub pnl_surukle_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_surukle.MouseDown
         ' Dragging lasts from mouse down until mouse up on the panel.
         surukle = True
         p1 = e.Location
