@@ -5,7 +5,7 @@ Partial Public Class frm_ana
     Dim motorlar As New List(Of motor)
 
     Private surukle As Boolean
-    Private p1 As Point
+    Private basmaNoktasi As Point
     Private gecmisbekliyor As Boolean
 
 
@@ -485,14 +485,14 @@ Partial Public Class frm_ana
     ''' Reads the log file given in the gpar argument and builds the detail rows off the UI thread.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        Dim ipic As String = "|"
+        Dim eklenenler As String = "|"
         Dim currentSize As Long
-        Dim lv As List(Of ListViewItem)
-        Dim i As gpar = e.Argument
+        Dim satirlar As List(Of ListViewItem)
+        Dim p As gpar = e.Argument
         Dim s As String
         currentSize = 0
-        lv = New List(Of ListViewItem)
-        Using fsSource As New System.IO.FileStream(i.dosya, IO.FileMode.Open)
+        satirlar = New List(Of ListViewItem)
+        Using fsSource As New System.IO.FileStream(p.dosya, IO.FileMode.Open)
             Using srSource As New System.IO.StreamReader(fsSource, System.Text.Encoding.UTF8)
                 currentSize = srSource.BaseStream.Length
                 ' Percent per byte: for a 2,000 byte file this is 0.05, so a stream position of
@@ -508,33 +508,33 @@ Partial Public Class frm_ana
                         ' "IP" mode lists each distinct field 3 once from rows marked "B"; "S"
                         ' mode does the same for rows marked "E"; any other type lists whole rows
                         ' whose field 2 equals it.
-                        If i.tip = "IP" And dizi(2) = "B" Then
-                            If InStr(ipic, "|" & dizi(3) & "|") = 0 Then
+                        If p.tip = "IP" And dizi(2) = "B" Then
+                            If InStr(eklenenler, "|" & dizi(3) & "|") = 0 Then
                                 Dim LVI As New ListViewItem("")
                                 LVI.SubItems.Add("")
                                 LVI.SubItems.Add("")
                                 LVI.SubItems.Add(dizi(3))
                                 LVI.SubItems.Add("")
-                                lv.Add(LVI)
-                                ipic = ipic & dizi(3) & "|"
+                                satirlar.Add(LVI)
+                                eklenenler = eklenenler & dizi(3) & "|"
                             End If
-                        ElseIf i.tip = "S" And dizi(2) = "E" Then
-                            If InStr(ipic, "|" & dizi(3) & "|") = 0 Then
+                        ElseIf p.tip = "S" And dizi(2) = "E" Then
+                            If InStr(eklenenler, "|" & dizi(3) & "|") = 0 Then
                                 Dim LVI As New ListViewItem("")
                                 LVI.SubItems.Add("")
                                 LVI.SubItems.Add("")
                                 LVI.SubItems.Add(dizi(3))
                                 LVI.SubItems.Add("")
-                                lv.Add(LVI)
-                                ipic = ipic & dizi(3) & "|"
+                                satirlar.Add(LVI)
+                                eklenenler = eklenenler & dizi(3) & "|"
                             End If
-                        ElseIf dizi(2) = i.tip Then
+                        ElseIf dizi(2) = p.tip Then
                             Dim lvi As New ListViewItem(dizi(0))
                             lvi.SubItems.Add(dizi(1))
                             lvi.SubItems.Add(dizi(2))
                             lvi.SubItems.Add(dizi(3))
                             lvi.SubItems.Add(dizi(4))
-                            lv.Add(lvi)
+                            satirlar.Add(lvi)
                         End If
                     End If
                     ' Position is that of the underlying stream, which the reader fills ahead in
@@ -543,7 +543,7 @@ Partial Public Class frm_ana
                 Loop
                 ' Rows are handed over only in this last report, whose handler runs on the UI
                 ' thread, so the ListView is never touched from the worker.
-                Me.BackgroundWorker1.ReportProgress(100, lv)
+                Me.BackgroundWorker1.ReportProgress(100, satirlar)
 
             End Using
         End Using
@@ -584,7 +584,7 @@ Partial Public Class frm_ana
     Private Sub pnl_surukle_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_surukle.MouseMove
         ' e.Location is relative to the panel, so moving the form by its change from the press
         ' point keeps the grabbed point under the cursor.
-        If surukle Then Me.Location += (e.Location - p1)
+        If surukle Then Me.Location += (e.Location - basmaNoktasi)
     End Sub
 
     Private Sub pnl_surukle_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_surukle.MouseUp
@@ -594,7 +594,7 @@ Partial Public Class frm_ana
     Private Sub pnl_surukle_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_surukle.MouseDown
         ' Dragging lasts from mouse down until mouse up on the panel.
         surukle = True
-        p1 = e.Location
+        basmaNoktasi = e.Location
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click

@@ -4,68 +4,68 @@ Partial Public Class frm_ana
     Inherits System.Windows.Forms.Form
 
     Public Sub ayargoster()
-        Dim kapali As String = "Çalışır Durumda"
-        Dim acik As String = "Durdurulmuş"
-        Dim takvim As String = "Takvim"
+        Dim calisir As String = "Çalışır Durumda"
+        Dim durdurulmus As String = "Durdurulmuş"
+        Dim ad As String = "Takvim"
 
         If Ayar.takvim Then
             btn_takvim_kapa.Enabled = True
             btn_takvim_ac.Enabled = False
-            lbl_takvim_bilgi.Text = String.Format("{0} {1}", takvim, kapali)
+            lbl_takvim_bilgi.Text = String.Format("{0} {1}", ad, calisir)
         Else
             btn_takvim_kapa.Enabled = False
             btn_takvim_ac.Enabled = True
-            lbl_takvim_bilgi.Text = String.Format("{0} {1}", takvim, acik)
+            lbl_takvim_bilgi.Text = String.Format("{0} {1}", ad, durdurulmus)
         End If
-        takvim = "IP Kontrolü"
+        ad = "IP Kontrolü"
         If Ayar.ip Then
             btn_ip_kapa.Enabled = True
             btn_ip_ac.Enabled = False
-            lbl_ip_bilgi.Text = String.Format("{0} {1}", takvim, kapali)
+            lbl_ip_bilgi.Text = String.Format("{0} {1}", ad, calisir)
         Else
             btn_ip_kapa.Enabled = False
             btn_ip_ac.Enabled = True
-            lbl_ip_bilgi.Text = String.Format("{0} {1}", takvim, acik)
+            lbl_ip_bilgi.Text = String.Format("{0} {1}", ad, durdurulmus)
         End If
-        takvim = "Site Kontrolü"
+        ad = "Site Kontrolü"
         If Ayar.host Then
             btn_site_kapa.Enabled = True
             btn_site_ac.Enabled = False
-            lbl_site_bilgi.Text = String.Format("{0} {1}", takvim, kapali)
+            lbl_site_bilgi.Text = String.Format("{0} {1}", ad, calisir)
         Else
             btn_site_kapa.Enabled = False
             btn_site_ac.Enabled = True
-            lbl_site_bilgi.Text = String.Format("{0} {1}", takvim, acik)
+            lbl_site_bilgi.Text = String.Format("{0} {1}", ad, durdurulmus)
         End If
-        takvim = "Adres Kontrolü"
+        ad = "Adres Kontrolü"
         If Ayar.url Then
             btn_url_kapa.Enabled = True
             btn_url_ac.Enabled = False
-            lbl_url_bilgi.Text = String.Format("{0} {1}", takvim, kapali)
+            lbl_url_bilgi.Text = String.Format("{0} {1}", ad, calisir)
         Else
             btn_url_kapa.Enabled = False
             btn_url_ac.Enabled = True
-            lbl_url_bilgi.Text = String.Format("{0} {1}", takvim, acik)
+            lbl_url_bilgi.Text = String.Format("{0} {1}", ad, durdurulmus)
         End If
-        takvim = "Arama Kontrolü"
+        ad = "Arama Kontrolü"
         If Ayar.motor Then
             btn_motor_kapa.Enabled = True
             btn_motor_ac.Enabled = False
-            lbl_motor_bilgi.Text = String.Format("{0} {1}", takvim, kapali)
+            lbl_motor_bilgi.Text = String.Format("{0} {1}", ad, calisir)
         Else
             btn_motor_kapa.Enabled = False
             btn_motor_ac.Enabled = True
-            lbl_motor_bilgi.Text = String.Format("{0} {1}", takvim, acik)
+            lbl_motor_bilgi.Text = String.Format("{0} {1}", ad, durdurulmus)
         End If
-        takvim = "Program Kontrolü"
+        ad = "Program Kontrolü"
         If Ayar.prg Then
             btn_prg_kapa.Enabled = True
             btn_prg_ac.Enabled = False
-            lbl_prg_bilgi.Text = String.Format("{0} {1}", takvim, kapali)
+            lbl_prg_bilgi.Text = String.Format("{0} {1}", ad, calisir)
         Else
             btn_prg_kapa.Enabled = False
             btn_prg_ac.Enabled = True
-            lbl_prg_bilgi.Text = String.Format("{0} {1}", takvim, acik)
+            lbl_prg_bilgi.Text = String.Format("{0} {1}", ad, durdurulmus)
         End If
 
         If cb_gecmis.Checked Then
