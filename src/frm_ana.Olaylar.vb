@@ -322,19 +322,16 @@ Partial Public Class frm_ana
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If Frm_al.goster(2) <> DialogResult.None Then
-        End If
+        Frm_al.goster(2)
 
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If Frm_al.goster(3) <> DialogResult.None Then
-        End If
+        Frm_al.goster(3)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        If Frm_al.goster(4) <> DialogResult.None Then
-        End If
+        Frm_al.goster(4)
     End Sub
 
     Private Sub cb_gecmis_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_gecmis.CheckedChanged
@@ -678,7 +675,7 @@ Partial Public Class frm_ana
         Me.tb_prg.Text = Me.tb_prg.Text.ToLower
         Me.tb_prg.Text = Me.tb_prg.Text.Replace("/", "")
         Me.tb_prg.Text = Me.tb_prg.Text.Replace("\", "")
-        Me.tb_prg.Text = Me.tb_prg.Text.Replace(Chr(34), "")
+        Me.tb_prg.Text = Me.tb_prg.Text.Replace(ControlChars.Quote, "")
         Me.tb_prg.Text = Me.tb_prg.Text.Replace("?", "")
         Me.tb_prg.Text = Me.tb_prg.Text.Replace("|", "")
         Me.tb_prg.Text = Me.tb_prg.Text.Replace("<", "")

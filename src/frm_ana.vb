@@ -149,7 +149,7 @@ Partial Public Class frm_ana
                         Dim litem As ListViewItem = lv_motor.Items.Add(s.Substring(2))
                         ' The digit after ">" sets the check box; any non-digit there makes CInt
                         ' throw.
-                        litem.Checked = CInt(s.Substring(1, 1).ToString) = 1
+                        litem.Checked = CInt(s.Substring(1, 1)) = 1
                         ' Sub-item 1 holds the engine's index in motorlar. motorkaydet relies on
                         ' it to find the stored lines, so items and motorlar must stay in step.
                         litem.SubItems.Add((motorlar.Count - 1).ToString)
@@ -188,8 +188,7 @@ Partial Public Class frm_ana
             Dim s As String = r.ReadLine
             If s = "###" Then Return
             If Not s.Substring(0, 1) = "#" Then
-                Dim litem As New ListViewItem(s)
-                l.Items.Add(litem)
+                l.Items.Add(s)
             End If
         End While
     End Sub
@@ -203,10 +202,9 @@ Partial Public Class frm_ana
             If File.Exists(ofd.FileName) Then
                 Using fs As New FileStream(ofd.FileName, FileMode.Open)
                     Using f As New StreamReader(fs, Encoding.UTF8)
-                        Dim rs As String = f.ReadLine
                         ' The current engines are cleared only after the header check passes, so a
                         ' wrong file leaves them intact.
-                        If Not rs = "#motortanim#" Then Hata("Motor Tanim Dosyası değil") : Return
+                        If Not f.ReadLine = "#motortanim#" Then Hata("Motor Tanim Dosyası değil") : Return
                         motorlar.Clear()
                         lv_motor.Items.Clear()
                         While Not f.Peek = -1
@@ -218,7 +216,7 @@ Partial Public Class frm_ana
                                 m.satir.Add(s)
                                 motorlar.Add(m)
                                 Dim litem As ListViewItem = lv_motor.Items.Add(s.Substring(2))
-                                litem.Checked = CInt(s.Substring(1, 1).ToString) = 1
+                                litem.Checked = CInt(s.Substring(1, 1)) = 1
                                 litem.SubItems.Add((motorlar.Count - 1).ToString)
                             Else
                                 If s.Substring(0, 1) = "p" Or s.Substring(0, 1) = "h" Then m.satir.Add(s)
@@ -378,8 +376,8 @@ Partial Public Class frm_ana
                 Dim t As String = lv_takvim.Items(i).SubItems(1).Text
                 ' Schedule lines ending in "N" grant internet access; lines ending in "F" enable
                 ' content filtering.
-                If t.EndsWith("N") Then If Not nvar Then nvar = True
-                If t.EndsWith("F") Then If Not fvar Then fvar = True
+                If t.EndsWith("N") Then nvar = True
+                If t.EndsWith("F") Then fvar = True
             Next
             If Not nvar Then Bilgi("Takvim açık fakat hiç internete bağlantı izni verilmemiş" & vbNewLine & "Dikkat! İnternete bağlanılanamayacak")
             If Not fvar Then Bilgi("Takvim açık fakat kötü içerik engelleme yapılmamış" & vbNewLine & "Dikkat! Kötü içeriğe izin verilecek")
@@ -466,11 +464,10 @@ Partial Public Class frm_ana
         lv_gdetay.Items.Clear()
         If lv_gecmis.SelectedItems.Count > 0 Then
             If File.Exists(lv_gecmis.SelectedItems(0).SubItems(1).Text) Then
-                ' The detail type is the combo text before the first "-".
-                Dim _tip As String = cb_gdetay.Text.Split("-"c)(0)
                 Dim p As New gpar
                 p.dosya = lv_gecmis.SelectedItems(0).SubItems(1).Text
-                p.tip = _tip
+                ' The detail type is the combo text before the first "-".
+                p.tip = cb_gdetay.Text.Split("-"c)(0)
                 ' The file is read on the background worker.
                 BackgroundWorker1.RunWorkerAsync(p)
             End If
@@ -494,9 +491,7 @@ Partial Public Class frm_ana
     ''' Uses an exact, case-sensitive match on the item text.
     ''' </summary>
     Public Function eklenişmi(ByRef lv As ListView, ByVal sat As String) As Boolean
-        Dim sons As Integer = lv.Items.Count - 1
-        Dim i As Integer
-        For i = 0 To sons
+        For i As Integer = 0 To lv.Items.Count - 1
             If lv.Items(i).Text = sat Then Return True
         Next
         Return False
